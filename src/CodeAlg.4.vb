@@ -4,17 +4,6 @@ Option Explicit On
 Partial Module CodeAlg
 	
 	''' <summary>
-	''' These hold the runB wrappers for the seven Окно2 buttons. Each handler reads MyObj from its
-	''' own property, so all seven must be set before a click can reach a handler.
-	''' </summary>
-	Public Property Окно20Кнопка50 As runB
-	Public Property Окно20Кнопка60 As runB
-	Public Property Окно20Кнопка70 As runB
-	Public Property Окно20Кнопка80 As runB
-	Public Property Окно20Кнопка90 As runB
-	Public Property Окно20Кнопка100 As runB
-	Public Property Окно20Кнопка110 As runB
-	''' <summary>
 	''' All seven handlers share this pattern and differ only in the button name and the target Url.
 	''' </summary>
 	Public Sub Окно20Кнопка50_Click(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -3,7 +3,6 @@ Partial Module CodeAlg
 
 
     '##############################Кнопки###########################
-    Public Property Окно20Кнопка260 As runB
     ''' <summary>
     ''' Окно20Кнопка260 must be assigned before a click gets past the startup check, because its
     ''' MyObj is read when SS is built.
@@ -29,7 +28,6 @@ Partial Module CodeAlg
         SS.Zavershit()
     End Sub
 
-    Public Property Окно20Кнопка270 As runB
     Public Sub Окно20Кнопка270_Click(sender As Object, e As EventArgs)
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim SS As New PropertysSobyt(Окно20Кнопка270.MyObj, e, Nothing, "Клик")
@@ -44,7 +42,6 @@ Partial Module CodeAlg
         SS.Zavershit()
     End Sub
 
-    Public Property Окно20Кнопка280 As runB
     Public Sub Окно20Кнопка280_Click(sender As Object, e As EventArgs)
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim SS As New PropertysSobyt(Окно20Кнопка280.MyObj, e, Nothing, "Клик")
@@ -59,7 +56,6 @@ Partial Module CodeAlg
         SS.Zavershit()
     End Sub
 
-    Public Property Окно20Кнопка290 As runB
     Public Sub Окно20Кнопка290_Click(sender As Object, e As EventArgs)
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim SS As New PropertysSobyt(Окно20Кнопка290.MyObj, e, Nothing, "Клик")
@@ -80,7 +76,6 @@ Partial Module CodeAlg
 
 
     '##############################Кнопки###########################
-    Public Property Окно30Кнопка10 As runB
     ''' <summary>
     ''' Same order as the Окно2 buttons: startup check, event wrapper, URL into Окно1.Браузер1, then
     ''' Zavershit.
@@ -99,7 +94,6 @@ Partial Module CodeAlg
         SS.Zavershit()
     End Sub
 
-    Public Property Окно30Кнопка20 As runB
     Public Sub Окно30Кнопка20_Click(sender As Object, e As EventArgs)
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim SS As New PropertysSobyt(Окно30Кнопка20.MyObj, e, Nothing, "Клик")
@@ -114,7 +108,6 @@ Partial Module CodeAlg
         SS.Zavershit()
     End Sub
 
-    Public Property Окно30Кнопка30 As runB
     Public Sub Окно30Кнопка30_Click(sender As Object, e As EventArgs)
         If RunProj.isINITIALIZATED Then Exit Sub
         Dim SS As New PropertysSobyt(Окно30Кнопка30.MyObj, e, Nothing, "Клик")

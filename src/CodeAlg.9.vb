@@ -1,16 +1,5 @@
 Partial Module CodeAlg
 
-    ''' <summary>
-    ''' Each property's MyObj is passed as the event source in the matching _Click handler, so it
-    ''' must be set before that handler gets past the initialization check.
-    ''' </summary>
-    Public Property Окно40Кнопка20() As runB
-    Public Property Окно40Кнопка30() As runB
-    Public Property Окно40Кнопка40() As runB
-    Public Property Окно40Кнопка50() As runB
-    Public Property Окно40Кнопка60() As runB
-    Public Property Окно40Кнопка70() As runB
-    Public Property Окно40Рекламная0() As runB
 
     Public Sub Окно40Кнопка20_Click(sender As System.Object, e As System.EventArgs)
         ' Clicks that arrive while RunProj.isINITIALIZATED is True are dropped before any event
