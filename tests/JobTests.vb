@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Reflection
-
 ''' <summary>
 ''' Each job of the program, triggered the way a user does it. J3 (the toolbar reaching the
 ''' page engine) is not here: Mono's browser has no engine to reach.

@@ -1,9 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Reflection
-Imports Xunit.Abstractions
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 <Assembly: TestCollectionOrderer("ZakrytieNaposledok", "Tests")>
 
