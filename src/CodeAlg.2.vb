@@ -33,10 +33,11 @@ Partial Module CodeAlg
     ''' A second handler for StatusTextChanged follows further down; both run on every change.
     ''' </summary>
     Public Sub Окно10Браузер10_StatusTextChangedNado(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Браузер10.StatusTextChanged
-        ' Empty status text and text that is not a well-formed URI leave lastLink unchanged, so it
-        ' keeps the last real link. sender is late-bound and must expose StatusText and lastLink.
+        ' Empty status text and text that is not a well-formed absolute URI leave lastLink
+        ' unchanged, so it keeps the last real link. sender is late-bound and must expose
+        ' StatusText and lastLink.
         If sender.StatusText <> "" Then
-            If (Uri.IsWellFormedUriString(sender.StatusText, UriKind.RelativeOrAbsolute)) Then
+            If (Uri.IsWellFormedUriString(sender.StatusText, UriKind.Absolute)) Then
                 sender.lastLink = sender.StatusText
             End If
 

@@ -265,7 +265,9 @@ Public Class PropertysSobyt
     ''' <summary>An event parameter by its name; MyZnak & "НАЖАТАЯ КЛАВИША" is the key pressed.</summary>
     Public Function ParamyUp(imya As String) As String
         If UCase(imya) = UCase(MyZnak & "НАЖАТАЯ КЛАВИША") AndAlso TypeOf Argumenty Is KeyEventArgs Then
-            Return CType(Argumenty, KeyEventArgs).KeyCode.ToString()
+            Dim klavisha = CType(Argumenty, KeyEventArgs).KeyCode
+            ' Enter and Return are one value, so ToString may give either name.
+            Return If(klavisha = Keys.Enter, "Enter", klavisha.ToString())
         End If
         Return ""
     End Function

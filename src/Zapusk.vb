@@ -22,7 +22,8 @@ Public Module Zapusk
 
     ''' <summary>
     ''' Registers every object of CodeAlg under its unique name. A field is the window's name and
-    ''' the object's name, spaces as "_", each followed by "0": Окно10Кнопка20 is "Окно1.Кнопка2".
+    ''' the object's name, spaces after the first letter as "_", each followed by "0": Окно10Кнопка20
+    ''' is "Окно1.Кнопка2", _Полезные_объекты0_Экран0 is "_Полезные объекты._Экран".
     ''' A window's field repeats its name: Окно20Окно20. Touching CodeAlg builds its fields.
     ''' </summary>
     Private Sub Zaregistrirovat()
@@ -35,7 +36,7 @@ Public Module Zapusk
     End Sub
 
     Private Function ImyaIz(chast As String) As String
-        Return Replace(Left(chast, Len(chast) - 1), "_", " ")
+        Return Left(chast, 1) & Replace(Mid(chast, 2, Len(chast) - 2), "_", " ")
     End Function
 
     ''' <summary>Attaches the handlers of CodeAlg that have no Handles clause.</summary>

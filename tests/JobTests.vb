@@ -25,6 +25,7 @@ Public Class JobTests
         Assert.True(Окно10Окно10.Visible)
         Assert.NotEqual("", TekstPriStarte)
         Assert.Equal(TekstPriStarte, AdresPriStarte)
+        Assert.Same(UniqObj.Dlya(_Полезные_объекты0_Экран0), RunProj.GetObjFromUniqName("_Полезные объекты._Экран"))
     End Sub
 
     <Fact>
@@ -61,6 +62,9 @@ Public Class JobTests
         status.SetValue(Окно10Браузер10, "Готово, страница загружена")
         Vyzvat(Окно10Браузер10, "OnStatusTextChanged", EventArgs.Empty)
         Assert.Equal("Готово, страница загружена", Окно10Надпись20.Text)
+        Assert.Equal("http://example.org/link", Окно10Браузер10.lastLink)
+        status.SetValue(Окно10Браузер10, "Done")
+        Vyzvat(Окно10Браузер10, "OnStatusTextChanged", EventArgs.Empty)
         Assert.Equal("http://example.org/link", Окно10Браузер10.lastLink)
     End Sub
 
