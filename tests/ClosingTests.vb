@@ -4,7 +4,7 @@ Option Explicit On
 <Collection("Закрытие")>
 Public Class ClosingTests
     <Fact>
-    Public Sub J13_ClosingOkno1EndsTheProgram_OtherWindowsOpen()
+    Public Sub ClosingOkno1EndsTheProgram_OtherWindowsOpen()
         Programma.Zapustit()
         Окно10Кнопка60.PerformClick()
         Dim taymer As New Timer With {.Interval = 100}

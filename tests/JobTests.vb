@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' Each job of the program, triggered the way a user does it. J3 (the toolbar reaching the
-''' page engine) is not here: Mono's browser has no engine to reach.
+''' Each job of the program, triggered the way a user does it. The toolbar reaching the page
+''' engine is not here: Mono's browser has no engine to reach.
 ''' </summary>
 Public Class JobTests
     Public Sub New()
@@ -21,7 +21,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J01_Start_ShowsOkno1AndGoesToTheStartAddress()
+    Public Sub Start_ShowsOkno1AndGoesToTheStartAddress()
         Assert.True(Окно10Окно10.Visible)
         Assert.NotEqual("", TekstPriStarte)
         Assert.Equal(TekstPriStarte, AdresPriStarte)
@@ -29,7 +29,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J02_TypedAddress_GoesByButtonAndByEnter()
+    Public Sub TypedAddress_GoesByButtonAndByEnter()
         Окно10Текст10.Text = "http://example.org/a"
         Окно10Кнопка10.PerformClick()
         Assert.Equal("http://example.org/a", Brauzer.Props.Url)
@@ -42,7 +42,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J04_BackAndForwardFollowTheBrowser()
+    Public Sub BackAndForwardFollowTheBrowser()
         Окно10ИнструментНазад0.Enabled = True
         Окно10ИнструментВперед0.Enabled = True
         Vyzvat(Окно10Браузер10, "OnCanGoBackChanged", EventArgs.Empty)
@@ -53,7 +53,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J05_StatusLineShowsTheStatusAndKeepsAWellFormedLink()
+    Public Sub StatusLineShowsTheStatusAndKeepsAWellFormedLink()
         Dim status = GetType(WebBrowserBase).GetField("status", BindingFlags.NonPublic Or BindingFlags.Instance)
         status.SetValue(Окно10Браузер10, "http://example.org/link")
         Vyzvat(Окно10Браузер10, "OnStatusTextChanged", EventArgs.Empty)
@@ -69,7 +69,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J06_NewWindowOpensTheLastLinkInBrowser1()
+    Public Sub NewWindowOpensTheLastLinkInBrowser1()
         Окно10Браузер10.lastLink = ""
         Dim e As New CancelEventArgs()
         Vyzvat(Окно10Браузер10, "OnNewWindow", e)
@@ -82,14 +82,14 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J07_Okno1SiteButtons()
+    Public Sub Okno1SiteButtons()
         KazhdayaKnopkaVedyotNaSvoySayt(Окно10Кнопка20, Окно10Кнопка30, Окно10Кнопка40, Окно10Кнопка50,
             Окно10Кнопка90, Окно10Кнопка100, Окно10Кнопка110, Окно10Кнопка120, Окно10Кнопка130,
             Окно10Кнопка140, Окно10Кнопка150, Окно10Кнопка160)
     End Sub
 
     <Fact>
-    Public Sub J08_ButtonsOpenTheCatalogueWindows()
+    Public Sub ButtonsOpenTheCatalogueWindows()
         Окно20Окно20.Hide()
         Окно30Окно30.Hide()
         Окно40Окно40.Hide()
@@ -102,21 +102,21 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J09_Okno2Buttons()
+    Public Sub Okno2Buttons()
         Окно10Кнопка60.PerformClick()
         KazhdayaKnopkaVedyotNaSvoySayt(Окно20Окно20.Controls.OfType(Of runB)().ToArray())
         Assert.Equal(29, Окно20Окно20.Controls.Count)
     End Sub
 
     <Fact>
-    Public Sub J10_Okno3Buttons()
+    Public Sub Okno3Buttons()
         Окно10Кнопка70.PerformClick()
         KazhdayaKnopkaVedyotNaSvoySayt(Окно30Окно30.Controls.OfType(Of runB)().ToArray())
         Assert.Equal(9, Окно30Окно30.Controls.Count)
     End Sub
 
     <Fact>
-    Public Sub J11_Okno4Buttons_FirstAndAdvertOnlyWhileTheTagsMatch()
+    Public Sub Okno4Buttons_FirstAndAdvertOnlyWhileTheTagsMatch()
         Окно10Кнопка80.PerformClick()
         KazhdayaKnopkaVedyotNaSvoySayt(Окно40Кнопка10, Окно40Рекламная0, Окно40Кнопка20, Окно40Кнопка30,
             Окно40Кнопка40, Окно40Кнопка50, Окно40Кнопка60, Окно40Кнопка70)
@@ -136,7 +136,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J12_ClosingACatalogueWindowHidesIt_UnlessForbidden()
+    Public Sub ClosingACatalogueWindowHidesIt_UnlessForbidden()
         For Each para In {(Окно20Окно20, Окно10Кнопка60), (Окно30Окно30, Окно10Кнопка70), (Окно40Окно40, Окно10Кнопка80)}
             Dim okno = para.Item1
             para.Item2.PerformClick()
