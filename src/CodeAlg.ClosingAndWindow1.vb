@@ -146,13 +146,13 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then Exit Sub
         ' Each handler does its work between creating PropertysSobyt and calling Zavershit; new
         ' steps belong between the two.
-        Dim Полл As New PropertysSobyt(Окно10Браузер10.MyObj, e, , "Статусная строка изменилась")
+        Dim sobyt As New PropertysSobyt(Окно10Браузер10.MyObj, e, , "Статусная строка изменилась")
         RunProj.GetObjFromUniqName("Окно1.Надпись2").Props.Text = RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Statustext
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10Браузер10_Cangoforwardchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Браузер10.CanGoForwardChanged '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10Браузер10.MyObj, e, , "Вперед можно изменилось")
+        Dim sobyt As New PropertysSobyt(Окно10Браузер10.MyObj, e, , "Вперед можно изменилось")
         ' Only the exact values "Да" and "Нет", in any case, change Enabled; any other value
         ' leaves the forward button as it was.
         If returnBoolean(UCase(RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Cangoforward) = UCase("Да")) Then
@@ -161,82 +161,82 @@ Partial Module CodeAlg
             RunProj.GetObjFromUniqName("Окно1.ИнструментВперед").Props.Enabled = "Нет"
         End If
 
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10Браузер10_Cangobackchanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Браузер10.CanGoBackChanged '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10Браузер10.MyObj, e, , "Назад можно изменилось")
+        Dim sobyt As New PropertysSobyt(Окно10Браузер10.MyObj, e, , "Назад можно изменилось")
         If returnBoolean(UCase(RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Cangoback) = UCase("Да")) Then
             RunProj.GetObjFromUniqName("Окно1.ИнструментНазад").Props.Enabled = "Да"
         ElseIf returnBoolean(UCase(RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Cangoback) = UCase("Нет")) Then
             RunProj.GetObjFromUniqName("Окно1.ИнструментНазад").Props.Enabled = "Нет"
         End If
 
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10Текст10_Keydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Окно10Текст10.KeyDown '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10Текст10.MyObj, e, , "Нажатие вниз кнопки")
+        Dim sobyt As New PropertysSobyt(Окно10Текст10.MyObj, e, , "Нажатие вниз кнопки")
         ' Enter in the address box runs the same navigation as clicking Кнопка10; e is passed as
         ' Nothing, so that handler must not read it.
-        If returnBoolean(UCase(Полл.ParamyUp(MyZnak & "НАЖАТАЯ КЛАВИША")) = UCase("enter")) Then Окно10Кнопка10_Click(Окно10Кнопка10, Nothing)
-        Полл.Zavershit()
+        If returnBoolean(UCase(sobyt.ParamyUp(MyZnak & "НАЖАТАЯ КЛАВИША")) = UCase("enter")) Then Окно10Кнопка10_Click(Окно10Кнопка10, Nothing)
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10Кнопка10_Created(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Кнопка10.Created '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10Кнопка10.MyObj, e, , "Создание")
+        Dim sobyt As New PropertysSobyt(Окно10Кнопка10.MyObj, e, , "Создание")
         Окно10Кнопка10_Click(Окно10Кнопка10, Nothing)
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10Кнопка10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Кнопка10.Click '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10Кнопка10.MyObj, e, , "Клик")
+        Dim sobyt As New PropertysSobyt(Окно10Кнопка10.MyObj, e, , "Клик")
         ' The typed text goes to Url as it is, with no check or added scheme.
         RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Url = RunProj.GetObjFromUniqName("Окно1.Текст1").Props.Text
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10ИнструментНазад0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10ИнструментНазад0.Click '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10ИнструментНазад0.MyObj, e, , "Клик")
+        Dim sobyt As New PropertysSobyt(Окно10ИнструментНазад0.MyObj, e, , "Клик")
         RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Goback()
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10ИнструментВперед0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10ИнструментВперед0.Click '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10ИнструментВперед0.MyObj, e, , "Клик")
+        Dim sobyt As New PropertysSobyt(Окно10ИнструментВперед0.MyObj, e, , "Клик")
         RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Goforward()
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10ИнструментОбновить0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10ИнструментОбновить0.Click '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10ИнструментОбновить0.MyObj, e, , "Клик")
+        Dim sobyt As New PropertysSobyt(Окно10ИнструментОбновить0.MyObj, e, , "Клик")
         RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Refreshpage("полностью")
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10ИнструментДомой0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10ИнструментДомой0.Click '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10ИнструментДомой0.MyObj, e, , "Клик")
+        Dim sobyt As New PropertysSobyt(Окно10ИнструментДомой0.MyObj, e, , "Клик")
         RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Gohome()
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
     Public Sub Окно10Кнопка20_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Кнопка20.Click '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10Кнопка20.MyObj, e, , "Клик")
+        Dim sobyt As New PropertysSobyt(Окно10Кнопка20.MyObj, e, , "Клик")
         RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Url = "http://yandex.ru"
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10Кнопка30_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Кнопка30.Click '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10Кнопка30.MyObj, e, , "Клик")
+        Dim sobyt As New PropertysSobyt(Окно10Кнопка30.MyObj, e, , "Клик")
         RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Url = "http://google.ru"
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
     Public Sub Окно10Кнопка40_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно10Кнопка40.Click '(ВВЕДЕН в isINITIALIZATED=True)
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Полл As New PropertysSobyt(Окно10Кнопка40.MyObj, e, , "Клик")
+        Dim sobyt As New PropertysSobyt(Окно10Кнопка40.MyObj, e, , "Клик")
         RunProj.GetObjFromUniqName("Окно1.Браузер1").Props.Url = "http://mail.ru"
-        Полл.Zavershit()
+        sobyt.Zavershit()
     End Sub
 
 End Module
